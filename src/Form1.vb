@@ -1,0 +1,85 @@
+Imports System.IO
+
+Public Class Form1
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim PCname As String = Environment.UserName()
+        ' Cleared first so the count shown at the end covers only this click.
+        ListBox1.Items.Clear()
+        Try
+            ' Arrange string with all file names within a given directory
+            Dim files() As String = IO.Directory.GetFiles("C:\Windows\Temp")
+            ' GetFiles is not recursive, so files in subfolders stay. A missing or unreadable
+            ' folder skips only this block, because each folder has its own Try.
+            For Each FileName In files
+                ListBox1.Items.Add(FileName)
+                ' The path is listed before deleting. If a delete throws, the rest of this folder
+                ' is skipped, but that path still counts.
+                File.Delete(FileName)
+
+            Next
+        Catch ex As Exception
+        End Try
+        Try
+            ' Arrange string with all file names within a given directory
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Temp")
+            For Each FileName In files
+                ListBox1.Items.Add(FileName)
+                File.Delete(FileName)
+
+            Next
+        Catch ex As Exception
+        End Try
+        Try
+            ' Arrange string with all file names within a given directory
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Cookies")
+            For Each FileName In files
+                ListBox1.Items.Add(FileName)
+                File.Delete(FileName)
+            Next
+        Catch ex As Exception
+        End Try
+        Try
+            ' Arrange string with all file names within a given directory
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Microsoft\Windows\Temporary Internet Files")
+            For Each FileName In files
+                ListBox1.Items.Add(FileName)
+                File.Delete(FileName)
+            Next
+        Catch ex As Exception
+        End Try
+        Try
+            ' Arrange string with all file names within a given directory
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Recent")
+            For Each FileName In files
+                ListBox1.Items.Add(FileName)
+                File.Delete(FileName)
+            Next
+        Catch ex As Exception
+        End Try
+        Try
+            ' Arrange string with all file names within a given directory
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Google\Chrome\User Data\Default\Cache")
+            For Each FileName In files
+                ListBox1.Items.Add(FileName)
+                File.Delete(FileName)
+            Next
+        Catch ex As Exception
+        End Try
+        Try
+            ' Runs after the file pass on the same folder. Each subfolder is removed with all its
+            ' contents.
+            Dim files() As String = IO.Directory.GetDirectories("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Recent")
+            For Each DirName In files
+                ListBox1.Items.Add(DirName)
+                My.Computer.FileSystem.DeleteDirectory(DirName, FileIO.DeleteDirectoryOption.DeleteAllContents)
+            Next
+        Catch ex As Exception
+        End Try
+        ' Each subfolder counts as one item, however many files it held.
+        Label2.Text = "Number Of Deleted Items: " & ListBox1.Items.Count()
+    End Sub
+   
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        Process.Start("http://store.example/")
+    End Sub
+End Class
