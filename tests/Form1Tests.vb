@@ -41,4 +41,29 @@ Public Class Form1Tests
         Assert.NotNull(Window.BackgroundImage)
         Assert.NotSame(New Form().Icon, Window.Icon)
     End Sub
+
+    <Fact>
+    Public Sub CleanDeletesListsAndCountsFilesAndRecentSubfolders()
+        Dim deleted As String() = {MakeFile("C:\Windows\Temp", "a.tmp"),
+                                   MakeFile(AppData & "Local\Temp", "b.tmp"),
+                                   MakeFile(Recent, "c.lnk"),
+                                   Path.GetDirectoryName(MakeFile(Path.Combine(Recent, "sub"), "d.lnk"))}
+
+        Assert.Equal(deleted, Clean())
+        Assert.All(deleted, Sub(item) Assert.False(File.Exists(item) OrElse Directory.Exists(item), item))
+        Assert.Equal("Number Of Deleted Items: 4", Window.Controls("Label2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub CleanSkipsMissingFoldersKeepsNestedFilesAndCountsOnlyItsOwnClick()
+        ' There is no Cookies folder: the folders after it are still cleaned.
+        Dim nested As String = MakeFile(Path.Combine("C:\Windows\Temp", "sub"), "kept.tmp")
+        Dim cache As String = MakeFile(AppData & "Local\Google\Chrome\User Data\Default\Cache", "e")
+        Assert.Equal({cache}, Clean())
+        Assert.True(File.Exists(nested))
+
+        Dim link As String = MakeFile(Recent, "f.lnk")
+        Assert.Equal({link}, Clean())
+        Assert.Equal("Number Of Deleted Items: 1", Window.Controls("Label2").Text)
+    End Sub
 End Class
