@@ -26,8 +26,9 @@ Public Class Form1Tests
 
     Private Shared Function MakeFile(folder As String, name As String) As String
         Directory.CreateDirectory(folder)
-        File.WriteAllText(Path.Combine(folder, name), "x")
-        Return Path.Combine(folder, name)
+        Dim item As String = Path.Combine(folder, name)
+        File.WriteAllText(item, "x")
+        Return item
     End Function
 
     Private Function Clean() As String()
