@@ -11,10 +11,13 @@ Public Class Form1
             ' GetFiles is not recursive, so files in subfolders stay. A missing or unreadable
             ' folder skips only this block, because each folder has its own Try.
             For Each FileName In files
-                ListBox1.Items.Add(FileName)
-                ' The path is listed before deleting. If a delete throws, the rest of this folder
-                ' is skipped, but that path still counts.
-                File.Delete(FileName)
+                ' A path is listed only once it is deleted. A file that can't be deleted (locked or
+                ' in use) is left out, and the rest of this folder is still cleaned.
+                Try
+                    File.Delete(FileName)
+                    ListBox1.Items.Add(FileName)
+                Catch ex As Exception
+                End Try
 
             Next
         Catch ex As Exception
@@ -23,8 +26,11 @@ Public Class Form1
             ' Arrange string with all file names within a given directory
             Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Temp")
             For Each FileName In files
-                ListBox1.Items.Add(FileName)
-                File.Delete(FileName)
+                Try
+                    File.Delete(FileName)
+                    ListBox1.Items.Add(FileName)
+                Catch ex As Exception
+                End Try
 
             Next
         Catch ex As Exception
@@ -33,8 +39,11 @@ Public Class Form1
             ' Arrange string with all file names within a given directory
             Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Cookies")
             For Each FileName In files
-                ListBox1.Items.Add(FileName)
-                File.Delete(FileName)
+                Try
+                    File.Delete(FileName)
+                    ListBox1.Items.Add(FileName)
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
         End Try
@@ -42,8 +51,11 @@ Public Class Form1
             ' Arrange string with all file names within a given directory
             Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Microsoft\Windows\Temporary Internet Files")
             For Each FileName In files
-                ListBox1.Items.Add(FileName)
-                File.Delete(FileName)
+                Try
+                    File.Delete(FileName)
+                    ListBox1.Items.Add(FileName)
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
         End Try
@@ -51,8 +63,11 @@ Public Class Form1
             ' Arrange string with all file names within a given directory
             Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Recent")
             For Each FileName In files
-                ListBox1.Items.Add(FileName)
-                File.Delete(FileName)
+                Try
+                    File.Delete(FileName)
+                    ListBox1.Items.Add(FileName)
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
         End Try
@@ -60,18 +75,24 @@ Public Class Form1
             ' Arrange string with all file names within a given directory
             Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Google\Chrome\User Data\Default\Cache")
             For Each FileName In files
-                ListBox1.Items.Add(FileName)
-                File.Delete(FileName)
+                Try
+                    File.Delete(FileName)
+                    ListBox1.Items.Add(FileName)
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
         End Try
         Try
             ' Runs after the file pass on the same folder. Each subfolder is removed with all its
-            ' contents.
+            ' contents; one that can't be removed whole is left out, like a locked file.
             Dim files() As String = IO.Directory.GetDirectories("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Recent")
             For Each DirName In files
-                ListBox1.Items.Add(DirName)
-                My.Computer.FileSystem.DeleteDirectory(DirName, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                Try
+                    My.Computer.FileSystem.DeleteDirectory(DirName, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    ListBox1.Items.Add(DirName)
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
         End Try

@@ -21,6 +21,7 @@ Public Class Form1Tests
         Window.Dispose()
         Dim work As String = Environment.CurrentDirectory
         Environment.CurrentDirectory = StartDirectory
+        Chattr("-i", work)
         Directory.Delete(work, True)
     End Sub
 
@@ -30,6 +31,19 @@ Public Class Form1Tests
         File.WriteAllText(item, "x")
         Return item
     End Function
+
+    ' Under Mono a read-only or open file is still deleted, so a locked file is an immutable one (needs root).
+    Private Shared Function LockedFile(folder As String, name As String) As String
+        Dim item As String = MakeFile(folder, name)
+        Chattr("+i", item)
+        Return item
+    End Function
+
+    Private Shared Sub Chattr(flag As String, item As String)
+        Using run As Process = Process.Start("chattr", "-R " & flag & " """ & item & """")
+            run.WaitForExit()
+        End Using
+    End Sub
 
     Private Function Clean() As String()
         CType(Window.Controls("Button2"), Button).PerformClick()
@@ -56,15 +70,20 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub CleanSkipsMissingFoldersKeepsNestedFilesAndCountsOnlyItsOwnClick()
+    Public Sub CleanSkipsMissingFoldersAndLockedItemsKeepsNestedFilesAndCountsOnlyItsOwnClick()
         ' There is no Cookies folder: the folders after it are still cleaned.
         Dim nested As String = MakeFile(Path.Combine("C:\Windows\Temp", "sub"), "kept.tmp")
+        ' A locked file stays and is not listed; the other files of its folder are still deleted.
+        Dim locked As String = LockedFile("C:\Windows\Temp", "locked.tmp")
+        Dim temp As String = MakeFile("C:\Windows\Temp", "g.tmp")
         Dim cache As String = MakeFile(AppData & "Local\Google\Chrome\User Data\Default\Cache", "e")
-        Assert.Equal({cache}, Clean())
-        Assert.True(File.Exists(nested))
+        Assert.Equal({temp, cache}, Clean())
+        Assert.True(File.Exists(nested) AndAlso File.Exists(locked))
 
         Dim link As String = MakeFile(Recent, "f.lnk")
+        Dim held As String = LockedFile(Path.Combine(Recent, "held"), "h.lnk")
         Assert.Equal({link}, Clean())
+        Assert.True(File.Exists(held))
         Assert.Equal("Number Of Deleted Items: 1", Window.Controls("Label2").Text)
     End Sub
 End Class
