@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class Form1
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim PCname As String = Environment.UserName()
+        Dim UserName As String = Environment.UserName()
         ' Cleared first so the count shown at the end covers only this click.
         ListBox1.Items.Clear()
         Try
@@ -24,7 +24,7 @@ Public Class Form1
         End Try
         Try
             ' Arrange string with all file names within a given directory
-            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Temp")
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & UserName & "\AppData\Local\Temp")
             For Each FileName In files
                 Try
                     File.Delete(FileName)
@@ -37,7 +37,7 @@ Public Class Form1
         End Try
         Try
             ' Arrange string with all file names within a given directory
-            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Cookies")
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & UserName & "\AppData\Roaming\Microsoft\Windows\Cookies")
             For Each FileName In files
                 Try
                     File.Delete(FileName)
@@ -49,7 +49,7 @@ Public Class Form1
         End Try
         Try
             ' Arrange string with all file names within a given directory
-            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Microsoft\Windows\Temporary Internet Files")
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & UserName & "\AppData\Local\Microsoft\Windows\Temporary Internet Files")
             For Each FileName In files
                 Try
                     File.Delete(FileName)
@@ -61,7 +61,7 @@ Public Class Form1
         End Try
         Try
             ' Arrange string with all file names within a given directory
-            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Recent")
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & UserName & "\AppData\Roaming\Microsoft\Windows\Recent")
             For Each FileName In files
                 Try
                     File.Delete(FileName)
@@ -73,7 +73,7 @@ Public Class Form1
         End Try
         Try
             ' Arrange string with all file names within a given directory
-            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & PCname & "\AppData\Local\Google\Chrome\User Data\Default\Cache")
+            Dim files() As String = IO.Directory.GetFiles("C:\Users\" & UserName & "\AppData\Local\Google\Chrome\User Data\Default\Cache")
             For Each FileName In files
                 Try
                     File.Delete(FileName)
@@ -86,7 +86,7 @@ Public Class Form1
         Try
             ' Runs after the file pass on the same folder. Each subfolder is removed with all its
             ' contents; one that can't be removed whole is left out, like a locked file.
-            Dim files() As String = IO.Directory.GetDirectories("C:\Users\" & PCname & "\AppData\Roaming\Microsoft\Windows\Recent")
+            Dim files() As String = IO.Directory.GetDirectories("C:\Users\" & UserName & "\AppData\Roaming\Microsoft\Windows\Recent")
             For Each DirName In files
                 Try
                     My.Computer.FileSystem.DeleteDirectory(DirName, FileIO.DeleteDirectoryOption.DeleteAllContents)
