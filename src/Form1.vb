@@ -86,8 +86,8 @@ Public Class Form1
         Try
             ' Runs after the file pass on the same folder. Each subfolder is removed with all its
             ' contents; one that can't be removed whole is left out, like a locked file.
-            Dim files() As String = IO.Directory.GetDirectories("C:\Users\" & UserName & "\AppData\Roaming\Microsoft\Windows\Recent")
-            For Each DirName In files
+            Dim directories() As String = IO.Directory.GetDirectories("C:\Users\" & UserName & "\AppData\Roaming\Microsoft\Windows\Recent")
+            For Each DirName In directories
                 Try
                     My.Computer.FileSystem.DeleteDirectory(DirName, FileIO.DeleteDirectoryOption.DeleteAllContents)
                     ListBox1.Items.Add(DirName)
